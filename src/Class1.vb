@@ -1,0 +1,6 @@
+''' <summary>
+''' Declares no members, so it holds no state and no behaviour.
+''' </summary>
+Public Class Class1
+
+End Class

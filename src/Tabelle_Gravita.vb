@@ -1,0 +1,60 @@
+Public Class Tabelle_Gravita
+
+    Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' Parses straight into the selected layer, using the current culture's decimal separator. A
+    ''' rejected entry keeps the dialog open and leaves zero in that layer.
+    ''' </summary>
+    Private Sub B_OK_IRSSkinFriction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_OK_GravitySkinFriction.Click
+        Dim svalue As String = TB_GravitySkinFriction.Text
+
+
+        If Not Double.TryParse(svalue, g_str.strati(RigaCheChiama).terra.SkinFriction) Then
+            MsgBox("Input errato!")
+            'MESSAGGIO ERRORE
+        Else
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub TB_GravitySkinFriction_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_GravitySkinFriction.KeyDown
+        Dim svalue As String
+
+        If e.KeyCode = Keys.Enter Then
+            svalue = TB_GravitySkinFriction.Text
+            If Not Double.TryParse(svalue, g_str.strati(RigaCheChiama).terra.SkinFriction) Then
+                MsgBox("Input errato!")
+                'MESSAGGIO ERRORE
+            Else
+                Me.Close()
+            End If
+        ElseIf e.KeyCode = Keys.Escape Then
+            ' Escape writes nothing to the layer. The undo only restores the box.
+            Me.TB_GravitySkinFriction.Undo()
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub BCancel_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Runs on every close, Cancel and Escape included, and refreshes column 6 for all layers, so
+    ''' grid row i must be layer i. Zero shows as the table prompt.
+    ''' </summary>
+    Private Sub Tabelle_Gravita_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Dim i As Integer
+        For i = 0 To g_str.strati.Count - 1
+            If g_str.strati(i).terra.SkinFriction <> 0 Then
+                g_main.Tabella.Rows(i).Cells.Item(6).Value = g_str.strati(i).terra.SkinFriction
+            Else
+                g_main.Tabella.Rows(i).Cells.Item(6).Value = "Tabella"
+            End If
+        Next
+    End Sub
+End Class

@@ -1,0 +1,78 @@
+''' <summary>
+''' Shows the skin-friction reference table and stores the typed value for layer RigaCheChiama.
+''' </summary>
+Public Class Tabelle_IGU
+
+    Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
+        Me.Close()
+    End Sub
+
+
+    Private Sub B_OK_IGUSkinFriction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_OK_IGUSkinFriction.Click
+  
+        Dim x As String = TB_IGUSkinFriction.Text
+
+        Dim y As Double = g_str.strati(RigaCheChiama).terra.SkinFriction
+
+        Dim ins As Boolean
+        ' On failure TryParse sets y to 0, so bad input stores 0 for this layer. Parsing uses the
+        ' current culture's decimal separator.
+        ins = Double.TryParse(x, y)
+        g_str.strati(RigaCheChiama).terra.SkinFriction = y
+
+
+        If ins = False Then
+            MsgBox("Input errato!")
+
+        Else
+            Me.Close()
+        End If
+
+    End Sub
+
+    Private Sub TB_IGUSkinFriction_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_IGUSkinFriction.KeyDown
+
+        ' Enter repeats the Ok logic; Escape closes without storing anything.
+        If e.KeyCode = Keys.Return Then
+
+            Dim x As String = TB_IGUSkinFriction.Text
+
+            Dim y As Double = g_str.strati(RigaCheChiama).terra.SkinFriction
+
+            Dim ins As Boolean
+            ins = Double.TryParse(x, y)
+            g_str.strati(RigaCheChiama).terra.SkinFriction = y
+
+            If ins = False Then
+                MsgBox("Input errato!")
+
+            Else
+                Me.Close()
+            End If
+
+        ElseIf e.KeyCode = Keys.Escape Then
+
+            TB_IGUSkinFriction.Undo()
+            Me.Close()
+
+        End If
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Runs on every close, Cancel included, and rewrites column 6 for all layers, showing
+    ''' "Tabella" where the value is 0. The grid needs at least strati.Count rows.
+    ''' </summary>
+    Private Sub Tabelle_IGU_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Dim j As Integer
+        For j = 0 To g_str.strati.Count - 1
+            If g_str.strati(j).terra.SkinFriction <> 0 Then
+                g_main.Tabella.Rows(j).Cells(6).Value = g_str.strati(j).terra.SkinFriction
+            Else
+                g_main.Tabella.Rows(j).Cells(6).Value = "Tabella"
+            End If
+        Next
+    End Sub
+
+End Class
