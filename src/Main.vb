@@ -264,9 +264,10 @@ Public Class Main
 
   ''' <summary>
   ''' Copies the committed cell value into the layer with the same index as the row. Column 6 is the
-  ''' side-friction button and is not stored here.
+  ''' side-friction button and is not stored here. Mono raises CellValidated before it commits the
+  ''' edited value, so CellValueChanged, which follows the commit, stores it too.
   ''' </summary>
-  Private Sub Tabella_CellValidated(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabella.CellValidated
+  Private Sub Tabella_CellValidated(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabella.CellValidated, Tabella.CellValueChanged
     ' Silenzio exception warning
     If e.RowIndex < 0 Then
       Return
