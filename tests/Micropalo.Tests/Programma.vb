@@ -26,21 +26,30 @@ Public MustInherit Class Programma
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        UI(Sub()
-               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                   If f IsNot g_main Then f.Close()
-               Next
-               g_main.Close()
-           End Sub)
-        filo.Join(10000)
+        Dim testi As List(Of String) = Messaggi(Sub()
+                                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                                        If f IsNot g_main Then f.Close()
+                                                    Next
+                                                    g_main.Close()
+                                                End Sub)
+        If Not filo.Join(10000) Then Throw New Exception("Main non si chiude: " & String.Join(" ", testi))
     End Sub
 
+    ''' <summary>
+    ''' Runs f on the program's thread. A message box that it shows fails the test.
+    ''' </summary>
     Protected Function UI(Of T)(ByVal f As Func(Of T)) As T
-        Return CType(g_main.Invoke(f), T)
+        Dim testi As New List(Of String)
+        Dim r As Object = Esegui(f, testi)
+        Assert.Empty(testi)
+        Return CType(r, T)
     End Function
 
     Protected Sub UI(ByVal a As Action)
-        g_main.Invoke(a)
+        UI(Function()
+               a()
+               Return True
+           End Function)
     End Sub
 
     ''' <summary>
@@ -48,20 +57,25 @@ Public MustInherit Class Programma
     ''' </summary>
     Protected Function Messaggi(ByVal a As Action) As List(Of String)
         Dim testi As New List(Of String)
-        Dim esito As IAsyncResult = g_main.BeginInvoke(a)
-        Do Until esito.IsCompleted
-            Thread.Sleep(50)
-            UI(Sub()
-                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                       If f.GetType.Name = "MessageBoxForm" Then
-                           testi.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                           f.Close()
-                       End If
-                   Next
-               End Sub)
-        Loop
-        g_main.EndInvoke(esito)
+        Esegui(a, testi)
         Return testi
+    End Function
+
+    Private Shared Function Esegui(ByVal d As [Delegate], ByVal testi As List(Of String)) As Object
+        Dim esito As IAsyncResult = g_main.BeginInvoke(d)
+        Dim limite As Date = Now.AddSeconds(30)
+        Do Until esito.AsyncWaitHandle.WaitOne(50)
+            If Now > limite Then Throw New TimeoutException("il programma non risponde")
+            g_main.Invoke(Sub()
+                              For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                  If f.GetType.Name = "MessageBoxForm" Then
+                                      testi.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                      f.Close()
+                                  End If
+                              Next
+                          End Sub)
+        Loop
+        Return g_main.EndInvoke(esito)
     End Function
 
     ''' <summary>
