@@ -8,6 +8,7 @@ Public Module Disegno
     Private Const Y_LL As Single = 186
     Private Const Y_LI As Single = 556
     Private caso As New Random
+    Private testo As New Font("Arial", 8)
 
     ''' <summary>
     ''' The y of a depth z (m, positive downward).
@@ -52,7 +53,6 @@ Public Module Disegno
         Dim larghezza As Single = grafica.VisibleClipBounds.Width
         Dim altezza As Single = grafica.VisibleClipBounds.Height
         Dim cx As Integer = CInt(larghezza / 2)
-        Dim testo As New Font("Arial", 8)
         grafica.Clear(Color.White)
 
         'strati
