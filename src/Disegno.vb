@@ -9,6 +9,9 @@ Public Module Disegno
     Private Const Y_LI As Single = 556
     Private caso As New Random
     Private testo As New Font("Arial", 8)
+    Private pennaSuolo As New Pen(Color.Black, 2)
+    Private pennaFalda As New Pen(Color.Blue, 2)
+    Private pennaCarico As New Pen(Color.Red, 3)
 
     ''' <summary>
     ''' The y of a depth z (m, positive downward).
@@ -61,16 +64,18 @@ Public Module Disegno
             Dim alto As Single = quota(z)
             z += g_str.strati(i).h
             Dim basso As Single = If(i = g_str.strati.Count - 1, altezza, quota(z))
-            grafica.FillRectangle(New SolidBrush(colore(g_str.strati(i).terra.materiale)), 0, alto, larghezza, basso - alto)
+            Using pennello As New SolidBrush(colore(g_str.strati(i).terra.materiale))
+                grafica.FillRectangle(pennello, 0, alto, larghezza, basso - alto)
+            End Using
             grafica.DrawLine(Pens.DimGray, 0, alto, larghezza, alto)
             grafica.DrawString(g_str.strati(i).terra.materiale, testo, Brushes.Black, larghezza - 70, alto + 2)
         Next
-        grafica.DrawLine(New Pen(Color.Black, 2), 0, Y_PC, larghezza, Y_PC)
+        grafica.DrawLine(pennaSuolo, 0, Y_PC, larghezza, Y_PC)
 
         'falda
         If g_falda.attiva Then
             Dim y As Single = quota(g_falda.zf)
-            grafica.DrawLine(New Pen(Color.Blue, 2), 0, y, larghezza, y)
+            grafica.DrawLine(pennaFalda, 0, y, larghezza, y)
             grafica.DrawString("Falda", testo, Brushes.Blue, 64, y - 14)
         End If
 
@@ -101,7 +106,7 @@ Public Module Disegno
         Dim coda As Single = If(g_main.RB_compressione.Checked, 30, Y_PC - 2)
         Dim punta As Single = If(g_main.RB_compressione.Checked, Y_PC - 2, 30)
         Dim verso As Single = Math.Sign(punta - coda)
-        grafica.DrawLine(New Pen(Color.Red, 3), cx, coda, cx, punta)
+        grafica.DrawLine(pennaCarico, cx, coda, cx, punta)
         grafica.FillPolygon(Brushes.Red, {New PointF(cx - 7, punta - 10 * verso), New PointF(cx + 7, punta - 10 * verso), New PointF(cx, punta)})
     End Sub
 End Module
