@@ -4,14 +4,14 @@ Public Class DatiTest
     <Fact>
     Public Sub Tipologia_imposta_palo_pressione_e_azzera_attrito()
         g_str.strati(0).terra.SkinFriction = 80
-        UI(Sub()
-               g_main.CB_fusto.Checked = True
-               g_main.RB_A.Checked = True
-           End Sub)
+        Assert.True(UI(Function()
+                           g_main.CB_fusto.Checked = True
+                           g_main.RB_A.Checked = True
+                           Return aggiornaA 'read before a paint of the shown window clears it
+                       End Function))
         Assert.Equal({"a", "0", "0"}, {g_micro.tipologia, CStr(g_micro.ll), CStr(g_micro.pi)})
         Assert.Equal({"0", "False", "False", "False"}, UI(Function() {g_main.TB_Pi.Text, CStr(g_main.TB_Pi.Enabled), CStr(g_main.CB_fusto.Checked), CStr(g_main.Label2000.Visible)}))
         Assert.Equal(0.0, g_str.strati(0).terra.SkinFriction)
-        Assert.True(aggiornaA)
         UI(Sub() g_main.RB_B.Checked = True)
         Assert.Equal({"b", "3", "500"}, {g_micro.tipologia, CStr(g_micro.ll), CStr(g_micro.pi)})
         Assert.Equal({"500", "True", "True"}, UI(Function() {g_main.TB_Pi.Text, CStr(g_main.TB_Pi.Enabled), CStr(g_main.Label500.Visible)}))

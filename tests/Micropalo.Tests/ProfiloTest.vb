@@ -8,16 +8,17 @@ Public Class ProfiloTest
 
     <Fact>
     Public Sub Ingressi_del_pannello()
-        UI(Sub()
-               g_main.TB_carico.Text = "150"
-               Invio(g_main.TB_carico)
-               g_main.TB_ll.Text = "4"
-               Invio(g_main.TB_ll)
-               g_main.TB_li.Text = "6"
-               Solleva(g_main.TB_li, "OnValidating", New CancelEventArgs)
-           End Sub)
+        'The flag is read on the program's thread, before a paint of the shown window clears it.
+        Assert.True(UI(Function()
+                           g_main.TB_carico.Text = "150"
+                           Invio(g_main.TB_carico)
+                           g_main.TB_ll.Text = "4"
+                           Invio(g_main.TB_ll)
+                           g_main.TB_li.Text = "6"
+                           Solleva(g_main.TB_li, "OnValidating", New CancelEventArgs)
+                           Return aggiornaC
+                       End Function))
         Assert.Equal({150.0, 4.0, 6.0}, {carico, g_micro.ll, g_micro.li})
-        Assert.True(aggiornaC)
         Dim uscita As New CancelEventArgs
         UI(Sub() g_main.TB_li.Text = "x")
         Assert.Equal({"Non hai inserito dei numeri!"}, Messaggi(Sub() Solleva(g_main.TB_li, "OnValidating", uscita)))
@@ -59,11 +60,11 @@ Public Class ProfiloTest
     ''' </summary>
     <Fact>
     Public Sub Bulbo_ricostruito_una_volta_per_tipologia()
-        UI(Sub()
-               g_main.TB_li.Text = "6"
-               Invio(g_main.TB_li)
-           End Sub)
-        Assert.True(aggiornaC)
+        Assert.True(UI(Function()
+                           g_main.TB_li.Text = "6"
+                           Invio(g_main.TB_li)
+                           Return aggiornaC
+                       End Function))
         Profilo()
         Assert.False(aggiornaC)
         Assert.Equal({186, 556, 556, 186}, {poligonoC(0).Y, poligonoC(99).Y, poligonoC(100).Y, poligonoC(199).Y})
