@@ -6,30 +6,34 @@ Public Class Tabelle_Gravita
     End Sub
 
     ''' <summary>
-    ''' Parses straight into the selected layer, using the current culture's decimal separator. A
-    ''' rejected entry keeps the dialog open and leaves zero in that layer.
+    ''' Stores the typed value in the selected layer, parsed with the current culture's decimal
+    ''' separator. A rejected entry keeps the dialog open and leaves that layer as it was.
     ''' </summary>
     Private Sub B_OK_IRSSkinFriction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_OK_GravitySkinFriction.Click
         Dim svalue As String = TB_GravitySkinFriction.Text
 
 
-        If Not Double.TryParse(svalue, g_str.strati(RigaCheChiama).terra.SkinFriction) Then
+        Dim y As Double
+        If Not Double.TryParse(svalue, y) Then
             MsgBox("Input errato!")
             'MESSAGGIO ERRORE
         Else
+            g_str.strati(RigaCheChiama).terra.SkinFriction = y
             Me.Close()
         End If
     End Sub
 
     Private Sub TB_GravitySkinFriction_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_GravitySkinFriction.KeyDown
         Dim svalue As String
+        Dim y As Double
 
         If e.KeyCode = Keys.Enter Then
             svalue = TB_GravitySkinFriction.Text
-            If Not Double.TryParse(svalue, g_str.strati(RigaCheChiama).terra.SkinFriction) Then
+            If Not Double.TryParse(svalue, y) Then
                 MsgBox("Input errato!")
                 'MESSAGGIO ERRORE
             Else
+                g_str.strati(RigaCheChiama).terra.SkinFriction = y
                 Me.Close()
             End If
         ElseIf e.KeyCode = Keys.Escape Then

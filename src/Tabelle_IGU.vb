@@ -15,10 +15,10 @@ Public Class Tabelle_IGU
         Dim y As Double = g_str.strati(RigaCheChiama).terra.SkinFriction
 
         Dim ins As Boolean
-        ' On failure TryParse sets y to 0, so bad input stores 0 for this layer. Parsing uses the
-        ' current culture's decimal separator.
+        ' Only a value that parses is stored, so bad input leaves this layer as it was. Parsing uses
+        ' the current culture's decimal separator.
         ins = Double.TryParse(x, y)
-        g_str.strati(RigaCheChiama).terra.SkinFriction = y
+        If ins Then g_str.strati(RigaCheChiama).terra.SkinFriction = y
 
 
         If ins = False Then
@@ -41,7 +41,7 @@ Public Class Tabelle_IGU
 
             Dim ins As Boolean
             ins = Double.TryParse(x, y)
-            g_str.strati(RigaCheChiama).terra.SkinFriction = y
+            If ins Then g_str.strati(RigaCheChiama).terra.SkinFriction = y
 
             If ins = False Then
                 MsgBox("Input errato!")

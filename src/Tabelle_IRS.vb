@@ -14,10 +14,10 @@ Public Class Tabelle_IRS
         Dim y As Double = g_str.strati(RigaCheChiama).terra.SkinFriction
 
         Dim ins As Boolean
-        ' On failure TryParse sets y to 0, so invalid text stores 0 for this layer. The decimal
-        ' separator follows the current culture.
+        ' Only a value that parses is stored, so invalid text leaves this layer as it was. The
+        ' decimal separator follows the current culture.
         ins = Double.TryParse(x, y)
-        g_str.strati(RigaCheChiama).terra.SkinFriction = y
+        If ins Then g_str.strati(RigaCheChiama).terra.SkinFriction = y
 
 
         If ins = False Then
@@ -40,7 +40,7 @@ Public Class Tabelle_IRS
 
             Dim ins As Boolean
             ins = Double.TryParse(x, y)
-            g_str.strati(RigaCheChiama).terra.SkinFriction = y
+            If ins Then g_str.strati(RigaCheChiama).terra.SkinFriction = y
 
             If ins = False Then
                 MsgBox("Input errato!")

@@ -21,8 +21,9 @@ Public Class AvvioTest
     End Sub
 
     ''' <summary>
-    ''' The grid's button opens the checked type's table, by click or by Enter; bad input says so
-    ''' and keeps the table open, a number entered with Enter goes into the layer and the grid.
+    ''' The grid's button opens the checked type's table, by click or by Enter; bad input, by Ok or
+    ''' by Enter, says so and keeps the table open and the layer's value, a number entered with Enter
+    ''' goes into the layer and the grid.
     ''' </summary>
     <Theory>
     <InlineData("D", GetType(Tabelle_IRS), "TB_IRSSkinFriction", "B_OK_IRSSkinFriction", False)>
@@ -43,10 +44,13 @@ Public Class AvvioTest
            End Sub)
         Dim tabella As Form = Aperta(modulo)
         Assert.NotNull(tabella)
+        g_str.strati(1).terra.SkinFriction = 7
         Dim testo As TextBox = UI(Function() CType(tabella.Controls(casella), TextBox))
         UI(Sub() testo.Text = "abc")
         Assert.Equal({"Input errato!"}, Messaggi(Sub() CType(tabella.Controls(ok), Button).PerformClick()))
+        Assert.Equal({"Input errato!"}, Messaggi(Sub() Invio(testo)))
         Assert.NotNull(Aperta(modulo))
+        Assert.Equal(7.0, g_str.strati(1).terra.SkinFriction)
         UI(Sub()
                testo.Text = N("", 12.5)
                Invio(testo)
