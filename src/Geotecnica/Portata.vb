@@ -264,7 +264,7 @@ Public Class Portata
 
                         If g_str.strati(I).terra.NSPT <> 0 Then
 
-                            punta = Math.PI / 4 * DP ^ 2 * (0.4 * g_str.strati(I).terra.NSPT)
+                            punta = Math.PI / 4 * DP ^ 2 * (0.4 * g_str.strati(I).terra.NSPT) * 1000
 
                         Else
 
