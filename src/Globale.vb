@@ -120,7 +120,7 @@ Public Module Globale
                 portata.p_bowels = portata.p_bowels / mgra + peso
                 portata.p_zweck = portata.p_zweck / mgra + peso
                 portata.p_veas = portata.p_veas / mgra + peso
-                portata.p_mammino = portata.p_mammino / mgra + peso
+                If portata.p_mammino <> 0 Then portata.p_mammino = portata.p_mammino / mgra + peso
                 If portata.p_user <> 0 Then portata.p_user = portata.p_user / mgra + peso
                 If portata.p_schneebeli <> 0 Then portata.p_schneebeli = portata.p_schneebeli / mgra + peso
                 If portata.p_bustamante <> 0 Then portata.p_bustamante = portata.p_bustamante / mgra + peso
@@ -299,7 +299,7 @@ Public Module Globale
 
 
         'preparo l'output
-        Dim fnt As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
+        Static fnt As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
 
         str1 = vbCrLf & vbTab & "La portata del micropalo è " & vbCrLf & vbCrLf
         g_main.RTB.Text = str1
