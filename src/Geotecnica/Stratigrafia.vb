@@ -35,7 +35,7 @@ Public Class Stratigrafia
     ''' <summary>
     ''' Sums gamma·h for the layers above plus the part of the current layer. It returns 0 above
     ''' ground or with no layers. With z_pc = 0 and 2 m at 18 over a layer at 20, z = -3 gives 36 +
-    ''' 20 = 56. Below an active water table, 10·(|z| − zf) is taken off.
+    ''' 20 = 56. Below an active water table, 10·(z_pc − z − zf) is taken off.
     ''' </summary>
     Public Function sigv(ByVal z As Double) As Double
         If z >= s_z0 Or s_str.Count = 0 Then
@@ -52,8 +52,8 @@ Public Class Stratigrafia
             pc -= s_str(i).h
         Next
         q += s_str(nz).terra.gamma * (pc - z)
-        If g_falda.attiva And Math.Abs(z) > g_falda.zf Then
-            q = q - 10 * (Math.Abs(z) - g_falda.zf)
+        If g_falda.attiva And s_z0 - z > g_falda.zf Then
+            q = q - 10 * (s_z0 - z - g_falda.zf)
         End If
         Return q
     End Function
