@@ -505,7 +505,9 @@ Public Class Main
   ''' Focus cannot leave the box until the depth parses.
   ''' </summary>
   Private Sub TB_Falda_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TB_Falda.Validating
-    If Double.TryParse(TB_Falda.Text, g_falda.zf) Then
+    Dim zf As Double
+    If Double.TryParse(TB_Falda.Text, zf) Then
+      g_falda.zf = zf
       Panel4.Invalidate()
     Else
       MessageBox.Show("Non hai inserito dei numeri!", "Errore!", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -515,7 +517,9 @@ Public Class Main
 
   Private Sub TB_Falda_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TB_Falda.KeyDown
     If e.KeyCode = Keys.Enter Then
-      If Double.TryParse(TB_Falda.Text, g_falda.zf) Then
+      Dim zf As Double
+      If Double.TryParse(TB_Falda.Text, zf) Then
+        g_falda.zf = zf
         Panel4.Invalidate()
       Else
         MessageBox.Show("Non hai inserito dei numeri!", "Errore!", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -580,8 +584,10 @@ Public Class Main
 
   Private Sub TB_carico_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TB_carico.KeyDown
     If e.KeyCode = Keys.Enter Then
-      ' TryParse sets carico to 0 on failure, and calcolo below still runs with that value.
-      If Double.TryParse(TB_carico.Text, carico) Then
+      ' A failed parse leaves carico as it was, and calcolo below still runs with that value.
+      Dim nuovoCarico As Double
+      If Double.TryParse(TB_carico.Text, nuovoCarico) Then
+        carico = nuovoCarico
         e.SuppressKeyPress = True
 
       Else
@@ -599,7 +605,9 @@ Public Class Main
   End Sub
 
   Private Sub TB_carico_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TB_carico.Validating
-    If Double.TryParse(TB_carico.Text, carico) Then
+    Dim nuovoCarico As Double
+    If Double.TryParse(TB_carico.Text, nuovoCarico) Then
+      carico = nuovoCarico
       Panel4.Invalidate()
     Else
       e.Cancel = True
@@ -618,7 +626,8 @@ Public Class Main
       ' Only a changed value sets the refresh flag for the checked type and recomputes. Unchanged
       ' input does nothing.
       If ll <> g_micro.ll Then
-        If Double.TryParse(TB_ll.Text, g_micro.ll) Then
+        If Double.TryParse(TB_ll.Text, ll) Then
+          g_micro.ll = ll
           If RB_A.Checked = True Then aggiornaA = True
           If RB_B.Checked = True Then aggiornaB = True
           If RB_C.Checked = True Or RB_D.Checked = True Then aggiornaC = True
@@ -642,7 +651,8 @@ Public Class Main
       Dim li As Double
       Double.TryParse(TB_li.Text, li)
       If li <> g_micro.li Then
-        If Double.TryParse(TB_li.Text, g_micro.li) Then
+        If Double.TryParse(TB_li.Text, li) Then
+          g_micro.li = li
           If RB_A.Checked = True Then aggiornaA = True
           If RB_B.Checked = True Then aggiornaB = True
           If RB_C.Checked = True Or RB_D.Checked = True Then aggiornaC = True
@@ -717,7 +727,9 @@ Public Class Main
   ''' </summary>
   Private Sub Panel4_Resize(sender As Object, e As System.EventArgs) Handles Panel4.Resize
     If AmmazzaEventi = True Then Exit Sub
+    Dim vecchia As Bitmap = bmp
     bmp = New Bitmap(Panel4.Size.Width, Panel4.Size.Height)
+    vecchia.Dispose()
   End Sub
 
   ''' <summary>
@@ -727,6 +739,7 @@ Public Class Main
     If AmmazzaEventi = True Then Exit Sub
     Dim grafica As Graphics = Graphics.FromImage(bmp)
     Disegno.disegna(grafica)
+    grafica.Dispose()
     e.Graphics.DrawImage(bmp, New Point(0, 0))
   End Sub
 

@@ -39,6 +39,10 @@ Public Class RisultatiTest
            End Sub)
         Assert.Equal(50.0, carico)
         Assert.False(rosso(PALO))
+        UI(Sub() g_main.TB_carico.Text = "x")
+        Assert.Equal({"Non hai inserito dei numeri!"}, Messaggi(Sub() Invio(g_main.TB_carico)))
+        Assert.Equal(50.0, carico)
+        UI(Sub() g_main.TB_carico.Text = "50")
     End Sub
 
     ''' <summary>
@@ -85,6 +89,11 @@ Public Class RisultatiTest
         Assert.True(Valore(r, "Schneebeli") > 0)
         Assert.False(UI(Function() g_main.CB_punta.Checked))
         Assert.False(UI(Function() g_main.TB_G.Enabled))
+        UI(Sub()
+               g_main.RB_A.Checked = True
+               g_main.RB_da1_1.Checked = True
+           End Sub)
+        Assert.DoesNotContain("Mammino", Report())
     End Sub
 
     ''' <summary>
@@ -104,7 +113,8 @@ Public Class RisultatiTest
         UI(Sub() Cella(0, 5, "10"))
         Dim senzaBulbo As Double = Valore(Report(), PALO)
         UI(Sub() g_main.RB_PuntaSbulbata.Checked = True)
-        Assert.Equal(Math.PI / 4 * (0.3 ^ 2 - 0.2 ^ 2) * 4, Valore(Report(), PALO) - senzaBulbo, 0.011)
+        Assert.Equal(LATERALE - PESO + Math.PI / 4 * 0.2 ^ 2 * 4000, senzaBulbo, 0.011)
+        Assert.Equal(Math.PI / 4 * (0.3 ^ 2 - 0.2 ^ 2) * 4000, Valore(Report(), PALO) - senzaBulbo, 0.011)
     End Sub
 
     <Fact>
