@@ -87,6 +87,7 @@ Public Class RisultatiTest
         Assert.DoesNotContain("istabilità", r)
         Assert.DoesNotContain("cedimento", r)
         Assert.True(Valore(r, "Schneebeli") > 0)
+        Assert.Equal(LATERALE, Valore(r, PALO), 0.011) 'no tip in tension, though it was on when the switch recomputed
         Assert.False(UI(Function() g_main.CB_punta.Checked))
         Assert.False(UI(Function() g_main.TB_G.Enabled))
         UI(Sub()
