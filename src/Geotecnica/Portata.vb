@@ -110,53 +110,50 @@ Public Class Portata
     ''' instance sums on top of the first. Depths are negative below ground.
     ''' </summary>
     Public Sub calcola(ByVal m As Micropalo)
-        Dim LC, DP, NC, AC, WC, FIC, COE0, COE, AV1, SAV1, SAV0, wpu, PU, ESPON, PI, FIPC, FIMP As Double
+        Dim LC, DP, COE, PI, FIPC As Double
         Dim I, J, K As Integer
-        Dim NS, QPS1, FIT, FIS, QSL, SATG, SFTG As Double
-        Dim PA, PB As Double
-        Dim TOP, DIFS, FI, Coef_pressione_terreno_riposo As Double
-        Dim herr, lamb As Double
-        Dim schiume As Double
-        Dim kati As Double
+        Dim passo As Double
+        Dim FI As Double
+        Dim angoloAttivo, angoloPassivo As Double
 
-        Dim TOPPONE, NT, L, lb As Double
-        Dim NSPT, BusG As Double
-        Dim delta, FIS1, Fm, beta, G, sigmav_medio, Qsmam, Qsbustamante As Double
+        Dim LB As Double
+        Dim NSPT As Double
+        Dim sigmav, Fm As Double
 
         ' The walk starts at the top of the bonded length, ll below ground, and goes down li in
         ' 1000 slices. With li = 10 each slice is 0.01 thick and the first is sampled at -ll -
         ' 0.005.
         LC = -m.ll        'lunghezza punta dalla superfice
-        FIS = m.li / 1000 'lunghezza del micropalo
-        FIS1 = 0
+        passo = m.li / 1000 'spessore del concio
+        sigmav = 0
         Fm = 1.5
         'micropalo
         PI = g_micro.pi
         FIPC = 0
-        DP = 1 * m.dp
+        DP = m.dp
         For J = 0 To 999
             ' Reset every slice because the bustamante branches enlarge DP. Without the reset the
             ' factors would compound over the 1000 slices.
             DP = m.dp
             'terreno
-            I = g_str.numero_strato_da_PC(LC - FIS / 2)
+            I = g_str.numero_strato_da_PC(LC - passo / 2)
             FI = Math.PI / 180 * g_str.strati(I).terra.fi
             COE = g_str.strati(I).terra.coesione
             NSPT = g_str.strati(I).terra.NSPT
-            ' herr is 45° - φ/2 and lamb is 45° + φ/2, both in radians.
-            herr = Math.PI / 180 * (45 - 0.5 * g_str.strati(I).terra.fi)
-            lamb = Math.PI / 180 * (45 + 0.5 * g_str.strati(I).terra.fi)
-            FIS1 = g_str.sigv(LC - FIS / 2)
+            ' angoloAttivo is 45° - φ/2 and angoloPassivo is 45° + φ/2, both in radians.
+            angoloAttivo = Math.PI / 180 * (45 - 0.5 * g_str.strati(I).terra.fi)
+            angoloPassivo = Math.PI / 180 * (45 + 0.5 * g_str.strati(I).terra.fi)
+            sigmav = g_str.sigv(LC - passo / 2)
 
-            bowels = Math.PI * DP * FIS * ((1 - Math.Sin(FI)) * Math.Tan(FI) * FIS1 + COE) + bowels
-            zweck = Math.PI * DP * FIS * 0.5 * (2 - Math.Sin(FI)) * Math.Tan(FI) * FIS1 + zweck
-            user = Math.PI * DP * FIS * g_str.strati(I).terra.SkinFriction + user
+            bowels = Math.PI * DP * passo * ((1 - Math.Sin(FI)) * Math.Tan(FI) * sigmav + COE) + bowels
+            zweck = Math.PI * DP * passo * 0.5 * (2 - Math.Sin(FI)) * Math.Tan(FI) * sigmav + zweck
+            user = Math.PI * DP * passo * g_str.strati(I).terra.SkinFriction + user
             ' schneebeli grows only for sand under traction with g_micro.pi above 300. Other
             ' slices add nothing.
             If g_micro.pi > 300 And g_str.strati(I).terra.materiale.ToLower = "sabbia" And g_main.RB_trazione.Checked = True Then
-                schneebeli = Math.PI * DP * FIS * Math.Tan(herr) * Math.Sin(FI) * 0.5 * FIS1 * (1 + Math.Exp(2 * Math.PI * Math.Tan(FI * 0.5))) + schneebeli
+                schneebeli = Math.PI * DP * passo * Math.Tan(angoloAttivo) * Math.Sin(FI) * 0.5 * sigmav * (1 + Math.Exp(2 * Math.PI * Math.Tan(FI * 0.5))) + schneebeli
             End If
-            If g_micro.pi > 300 Then mammino = Math.PI * DP * FIS * Math.Tan(FI) * FIS1 / 3 * (Math.Tan(lamb) ^ 2) + mammino
+            If g_micro.pi > 300 Then mammino = Math.PI * DP * passo * Math.Tan(FI) * sigmav / 3 * (Math.Tan(angoloPassivo) ^ 2) + mammino
             ' LC is still the slice top here. Within 5 m of ground the pressure term in veas is
             ' dropped.
             If Math.Abs(LC) < 5 Then
@@ -164,12 +161,12 @@ Public Class Portata
             Else : PI = m.pi
             End If
             ' Fm = 1.5 divides both the cohesion and tan φ.
-            veas = Math.PI * DP * FIS * (COE / Fm + Math.Tan(FI) / Fm * ((1 - Math.Sin(FI)) * FIS1 + PI / 3)) + veas
+            veas = Math.PI * DP * passo * (COE / Fm + Math.Tan(FI) / Fm * ((1 - Math.Sin(FI)) * sigmav + PI / 3)) + veas
             ' Layers with NSPT 0 add nothing to suzuki, littlejohn or bustamante. NSPT = 10 gives
             ' 190 per unit area for suzuki and 100 for littlejohn.
             If NSPT <> 0 Then
-                suzuki = Math.PI * DP * FIS * (0.007 * NSPT + 0.12) * 1000 + suzuki
-                littlejohn = Math.PI * DP * FIS * (0.01 * NSPT) * 1000 + littlejohn
+                suzuki = Math.PI * DP * passo * (0.007 * NSPT + 0.12) * 1000 + suzuki
+                littlejohn = Math.PI * DP * passo * (0.01 * NSPT) * 1000 + littlejohn
                 ' bustamante grows only with RB_C or RB_D, tipologia "c" or "d", and sabbia,
                 ' argilla or marna. Any other material adds nothing.
                 If g_main.RB_C.Checked = True Or g_main.RB_D.Checked = True Then
@@ -182,46 +179,46 @@ Public Class Portata
                                 DP = DP * 1.15
                                 ' NSPT = 20 gives 100 per unit area. Argilla with NSPT = 15 also
                                 ' gives (0.033 + 0.067) × 1000 = 100.
-                                bustamante = Math.PI * DP * FIS * (NSPT / 20 * 100) + bustamante
+                                bustamante = Math.PI * DP * passo * (NSPT / 20 * 100) + bustamante
                             ElseIf g_str.strati(I).terra.materiale.ToLower = "argilla" Then
                                 DP = DP * 1.2
-                                bustamante = Math.PI * DP * FIS * (0.033 + (0.067 * NSPT / 15)) * 1000 + bustamante
+                                bustamante = Math.PI * DP * passo * (0.033 + (0.067 * NSPT / 15)) * 1000 + bustamante
                             ElseIf g_str.strati(I).terra.materiale.ToLower = "marna" Then
                                 DP = DP * 1.15
-                                bustamante = Math.PI * DP * FIS * (0.1 + (0.05 * NSPT / 20)) * 1000 + bustamante
+                                bustamante = Math.PI * DP * passo * (0.1 + (0.05 * NSPT / 20)) * 1000 + bustamante
                             End If
                         Else
                             If g_str.strati(I).terra.materiale.ToLower = "sabbia" Then
                                 DP = DP * 1.5
-                                bustamante = Math.PI * DP * FIS * (NSPT / 20 * 100) + bustamante
+                                bustamante = Math.PI * DP * passo * (NSPT / 20 * 100) + bustamante
                             ElseIf g_str.strati(I).terra.materiale.ToLower = "argilla" Then
                                 DP = DP * 1.5
-                                bustamante = Math.PI * DP * FIS * (0.095 + (0.085 * NSPT / 15)) * 1000 + bustamante
+                                bustamante = Math.PI * DP * passo * (0.095 + (0.085 * NSPT / 15)) * 1000 + bustamante
                             ElseIf g_str.strati(I).terra.materiale.ToLower = "marna" Then
                                 DP = DP * 1.5
-                                bustamante = Math.PI * DP * FIS * (0.133 + (0.067 * NSPT / 20)) * 1000 + bustamante
+                                bustamante = Math.PI * DP * passo * (0.133 + (0.067 * NSPT / 20)) * 1000 + bustamante
                             End If
                         End If
                     ElseIf g_micro.tipologia = "c" Then
                         If g_str.strati(I).terra.materiale.ToLower = "sabbia" Then
                             DP = DP * 1.15
-                            bustamante = Math.PI * DP * FIS * (NSPT / 20 * 100) + bustamante
+                            bustamante = Math.PI * DP * passo * (NSPT / 20 * 100) + bustamante
                         ElseIf g_str.strati(I).terra.materiale.ToLower = "argilla" Then
                             DP = DP * 1.2
-                            bustamante = Math.PI * DP * FIS * (0.033 + (0.067 * NSPT / 15)) * 1000 + bustamante
+                            bustamante = Math.PI * DP * passo * (0.033 + (0.067 * NSPT / 15)) * 1000 + bustamante
                         ElseIf g_str.strati(I).terra.materiale.ToLower = "marna" Then
                             DP = DP * 1.15
-                            bustamante = Math.PI * DP * FIS * (0.1 + (0.05 * NSPT / 20)) * 1000 + bustamante
+                            bustamante = Math.PI * DP * passo * (0.1 + (0.05 * NSPT / 20)) * 1000 + bustamante
                         End If
                     End If
 
                 End If
             End If
 
-            LC = LC - FIS
+            LC = LC - passo
         Next
         'laterale fusto
-        FIS1 = 0
+        sigmav = 0
         LC = 0
         ' Optional friction on the upper length, from ground down ll in 1000 slices. It uses the
         ' same expression as bowels with the nominal m.dp.
@@ -231,8 +228,8 @@ Public Class Portata
                 I = g_str.numero_strato_da_PC(LC - LB / 2)
                 FI = Math.PI / 180 * g_str.strati(I).terra.fi
                 COE = g_str.strati(I).terra.coesione
-                FIS1 = g_str.sigv(LC - LB / 2)
-                laterale_fusto = Math.PI * m.dp * LB * ((1 - Math.Sin(FI)) * Math.Tan(FI) * FIS1 + COE) + laterale_fusto
+                sigmav = g_str.sigv(LC - LB / 2)
+                laterale_fusto = Math.PI * m.dp * LB * ((1 - Math.Sin(FI)) * Math.Tan(FI) * sigmav + COE) + laterale_fusto
                 LC = LC - LB
             Next
         End If
