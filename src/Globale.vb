@@ -216,16 +216,6 @@ Public Module Globale
     ''' </summary>
     Public Sub calcolo()
         Dim p As New Geotecnica.Portata
-        Dim str1 As String
-        Dim str2 As String
-        Dim str3 As String
-        Dim str4 As String
-        Dim str5 As String
-        Dim str6 As String
-        Dim str11 As String
-        Dim str12 As String
-        Dim str16 As String
-        Dim str17 As String
 
         ' Nothing is computed unless the results tab is the one showing.
         If g_main.TabControl1.SelectedTab.Name <> "Risultati" Then Exit Sub
@@ -301,8 +291,7 @@ Public Module Globale
         'preparo l'output
         Static fnt As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
 
-        str1 = vbCrLf & vbTab & "La portata del micropalo è " & vbCrLf & vbCrLf
-        g_main.RTB.Text = str1
+        g_main.RTB.Text = vbCrLf & vbTab & "La portata del micropalo è " & vbCrLf & vbCrLf
         ' This puts the caret at the end with nothing selected, so each SelectionColor applies to
         ' the next appended text. The colour is restored after every red line.
         g_main.RTB.Select(g_main.RTB.TextLength, 0)
@@ -310,32 +299,26 @@ Public Module Globale
         ' Abs lets a tension load entered as a negative number be compared by its magnitude.
         If Math.Abs(carico) > p.p_bowels Then
             g_main.RTB.SelectionColor = Drawing.Color.Red
-            str2 = String.Format(vbTab & "Formula palo di grande diametro" & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_bowels)
-            g_main.RTB.AppendText(str2)
+            g_main.RTB.AppendText(String.Format(vbTab & "Formula palo di grande diametro" & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_bowels))
             g_main.RTB.SelectionColor = g_main.RTB.ForeColor
         Else
-            str2 = String.Format(vbTab & "Formula palo di grande diametro" & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_bowels)
-            g_main.RTB.AppendText(str2)
+            g_main.RTB.AppendText(String.Format(vbTab & "Formula palo di grande diametro" & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_bowels))
         End If
 
         If Math.Abs(carico) > p.p_zweck Then
             g_main.RTB.SelectionColor = Drawing.Color.Red
-            str3 = String.Format(vbTab & "Fleming   " & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_zweck)
-            g_main.RTB.AppendText(str3)
+            g_main.RTB.AppendText(String.Format(vbTab & "Fleming   " & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_zweck))
             g_main.RTB.SelectionColor = g_main.RTB.ForeColor
         Else
-            str3 = String.Format(vbTab & "Fleming   " & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_zweck)
-            g_main.RTB.AppendText(str3)
+            g_main.RTB.AppendText(String.Format(vbTab & "Fleming   " & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_zweck))
         End If
 
         If Math.Abs(carico) > p.p_veas Then
             g_main.RTB.SelectionColor = Drawing.Color.Red
-            str4 = String.Format(vbTab & "Norma spagnola   " & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_veas)
-            g_main.RTB.AppendText(str4)
+            g_main.RTB.AppendText(String.Format(vbTab & "Norma spagnola   " & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_veas))
             g_main.RTB.SelectionColor = g_main.RTB.ForeColor
         Else
-            str4 = String.Format(vbTab & "Norma spagnola   " & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_veas)
-            g_main.RTB.AppendText(str4)
+            g_main.RTB.AppendText(String.Format(vbTab & "Norma spagnola   " & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_veas))
         End If
 
         ' A capacity of zero hides the line instead of printing 0.00 kN.
@@ -344,24 +327,20 @@ Public Module Globale
         Else
             If Math.Abs(carico) > p.p_mammino Then
                 g_main.RTB.SelectionColor = Drawing.Color.Red
-                str5 = String.Format(vbTab & "Mammino" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_mammino)
-                g_main.RTB.AppendText(str5)
+                g_main.RTB.AppendText(String.Format(vbTab & "Mammino" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_mammino))
                 g_main.RTB.SelectionColor = g_main.RTB.ForeColor
             Else
-                str5 = String.Format(vbTab & "Mammino" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_mammino)
-                g_main.RTB.AppendText(str5)
+                g_main.RTB.AppendText(String.Format(vbTab & "Mammino" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_mammino))
             End If
         End If
 
         If p.p_bustamante <> 0 Then
             If Math.Abs(carico) > p.p_bustamante Then
                 g_main.RTB.SelectionColor = Drawing.Color.Red
-                str16 = String.Format(vbTab & "Bustamante" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_bustamante)
-                g_main.RTB.AppendText(str16)
+                g_main.RTB.AppendText(String.Format(vbTab & "Bustamante" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_bustamante))
                 g_main.RTB.SelectionColor = g_main.RTB.ForeColor
             Else
-                str16 = String.Format(vbTab & "Bustamante" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_bustamante)
-                g_main.RTB.AppendText(str16)
+                g_main.RTB.AppendText(String.Format(vbTab & "Bustamante" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_bustamante))
             End If
         End If
 
@@ -369,12 +348,10 @@ Public Module Globale
         If p.p_schneebeli <> 0 Then
             If Math.Abs(carico) > p.p_schneebeli Then
                 g_main.RTB.SelectionColor = Drawing.Color.Red
-                str17 = String.Format(vbTab & "Schneebeli" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_schneebeli)
-                g_main.RTB.AppendText(str17)
+                g_main.RTB.AppendText(String.Format(vbTab & "Schneebeli" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_schneebeli))
                 g_main.RTB.SelectionColor = g_main.RTB.ForeColor
             Else
-                str17 = String.Format(vbTab & "Schneebeli" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_schneebeli)
-                g_main.RTB.AppendText(str17)
+                g_main.RTB.AppendText(String.Format(vbTab & "Schneebeli" & vbTab & vbTab & vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_schneebeli))
             End If
         End If
 
@@ -382,12 +359,10 @@ Public Module Globale
             g_main.RTB.AppendText(vbCrLf & vbTab & "La portata calcolata con la tensione" & vbCrLf & vbTab & "limite definita dall'utente vale:")
             If Math.Abs(carico) > p.p_user Then
                 g_main.RTB.SelectionColor = Drawing.Color.Red
-                str6 = String.Format(vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_user)
-                g_main.RTB.AppendText(str6)
+                g_main.RTB.AppendText(String.Format(vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_user))
                 g_main.RTB.SelectionColor = g_main.RTB.ForeColor
             Else
-                str6 = String.Format(vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_user)
-                g_main.RTB.AppendText(str6)
+                g_main.RTB.AppendText(String.Format(vbTab & vbTab & "{0:N2} kN" & vbCrLf, p.p_user))
             End If
         End If
 
@@ -397,19 +372,16 @@ Public Module Globale
         If g_main.RB_compressione.Checked = True And (stab <> 0) Then
             If carico > stab / 10 Then
                 g_main.RTB.SelectionColor = Drawing.Color.Red
-                str11 = String.Format(vbCrLf & vbCrLf & vbTab & "Il carico che manda in istabilità il micropalo è {0:N2} kN;" & vbCrLf & vbTab & "non è quindi garantito il fattore di sicurezza 10", stab)
-                g_main.RTB.AppendText(str11)
+                g_main.RTB.AppendText(String.Format(vbCrLf & vbCrLf & vbTab & "Il carico che manda in istabilità il micropalo è {0:N2} kN;" & vbCrLf & vbTab & "non è quindi garantito il fattore di sicurezza 10", stab))
                 g_main.RTB.SelectionColor = g_main.RTB.ForeColor
             Else
-                str11 = String.Format(vbCrLf & vbCrLf & vbTab & "Il carico che manda in istabilità il micropalo è {0:N2} kN;" & vbCrLf & vbTab & "è quindi garantito il fattore di sicurezza 10", stab)
-                g_main.RTB.AppendText(str11)
+                g_main.RTB.AppendText(String.Format(vbCrLf & vbCrLf & vbTab & "Il carico che manda in istabilità il micropalo è {0:N2} kN;" & vbCrLf & vbTab & "è quindi garantito il fattore di sicurezza 10", stab))
             End If
         End If
 
 
         If ced <> 0 Then
-            str12 = String.Format(vbCrLf & vbCrLf & vbTab & "La stima del cedimento è di {0:N4} m", ced)
-            g_main.RTB.AppendText(str12)
+            g_main.RTB.AppendText(String.Format(vbCrLf & vbCrLf & vbTab & "La stima del cedimento è di {0:N4} m", ced))
 
         End If
         ' The font is set once over all the text after every append. The per-line colours are left
@@ -459,7 +431,6 @@ Public Module Globale
         Dim str As IO.Stream = asm.GetManifestResourceStream(nome)
         ' The stream is not closed, because the image needs it to stay open for as long as the
         ' image is used.
-        Dim icon As Image = Image.FromStream(str, True)
-        Return icon
+        Return Image.FromStream(str, True)
     End Function
 End Module
