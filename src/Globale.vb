@@ -395,7 +395,7 @@ Public Module Globale
     ''' shown.
     ''' </summary>
     Public Function cedimento(ByVal Carico As Double, ByVal G As Double, ByVal Nu As Double, ByVal m As Geotecnica.Micropalo) As Double
-        Dim ss, ciap, acciaio, fe, fese, ph, AA, B, omega, tanhomega As Double
+        Dim ss, acciaio, fe, fese, ph, AA, B, omega, tanhomega As Double
         cedimento = 0
         If g_main.RB_compressione.Checked = True Then
             If g_main.CB_PesoPalo.Checked = True Then
@@ -403,13 +403,12 @@ Public Module Globale
             End If
             ' ph is the total pile length used by the formula.
             ph = m.ll + m.li
-            ' Both areas omit the /4, which cancels in the ratio ciap/ss = (de² - di²)/dp².
-            ciap = (m.de ^ 2 - m.di ^ 2) * pi
-            acciaio = pi * m.dp ^ 2 - ciap
+            ' Both areas omit the /4, which cancels in the ratio acciaio/ss = (de² - di²)/dp².
+            acciaio = (m.de ^ 2 - m.di ^ 2) * pi
             ss = pi * m.dp ^ 2
             ' This is a modulus weighted by area ratio. With a ratio of 0.25, fe = 0.25*210e6 +
             ' 0.75*30e6 = 75e6. G must be given in the same units as these constants.
-            fe = ciap / ss * 210000000 + (1 - ciap / ss) * 30000000
+            fe = acciaio / ss * 210000000 + (1 - acciaio / ss) * 30000000
 
             ' G = 0 would divide by zero here. calcolo calls this function only when G is nonzero.
             omega = ((ph / m.dp) / 2) * Sqrt(2 / (4 * fe / G))
