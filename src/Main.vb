@@ -26,17 +26,14 @@ Public Class Main
     Label500.Hide()
 
 
-    Dim testogamma As String
-    testogamma = "ν [ ]"
-    Me.Label13.Text = testogamma
+    Me.Label13.Text = "ν [ ]"
 
     Me.Text = g_dp.IntestazioneProgramma()
 
     Me.ComboBox_G.SelectedIndex = 0
 
 
-    testogamma = "γ [kN/m³]"
-    Me.Label16.Text = testogamma
+    Me.Label16.Text = "γ [kN/m³]"
 
 
     ' Default diameters are written with the decimal separator the program is using.
@@ -61,9 +58,7 @@ Public Class Main
     End If
 
 
-    Dim testoButtofnCorrelazioni As String
-    testoButtofnCorrelazioni = "Correlazioni NSPT <=> φ"
-    Me.B_Correlaioni.Text = testoButtofnCorrelazioni
+    Me.B_Correlaioni.Text = "Correlazioni NSPT <=> φ"
 
   End Sub
 
@@ -119,16 +114,11 @@ Public Class Main
 
     ' Header texts with the γ, φ and ³ symbols are set at run time and replace the plain designer
     ' headers.
-    Dim intestazioneColonnaGamma, intestazioneColonnaArgilla As String
-    intestazioneColonnaGamma = "γ [kN/m³]"
-    Tabella.Columns(2).HeaderCell.Value = intestazioneColonnaGamma
+    Tabella.Columns(2).HeaderCell.Value = "γ [kN/m³]"
 
-    intestazioneColonnaArgilla = "φ[°]"
-    Tabella.Columns(3).HeaderCell.Value = intestazioneColonnaArgilla
+    Tabella.Columns(3).HeaderCell.Value = "φ[°]"
 
-    Dim intestazoneColonnaWinkler As String
-    intestazoneColonnaWinkler = "Winkler [kg/cm³]"
-    Tabella.Columns(7).HeaderCell.Value = intestazoneColonnaWinkler
+    Tabella.Columns(7).HeaderCell.Value = "Winkler [kg/cm³]"
 
   End Sub
 
