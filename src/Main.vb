@@ -195,8 +195,7 @@ Public Class Main
     Dim novo As Boolean
 
     'Skip new rows.
-    Dim rowCollection As DataGridViewRowCollection = Tabella.Rows
-    If (rowCollection.Item(e.RowIndex).IsNewRow) Then
+    If (Tabella.Rows(e.RowIndex).IsNewRow) Then
       novo = True
     Else
       novo = False
@@ -204,8 +203,8 @@ Public Class Main
 
     If Not novo Then
 
-      Dim newInteger As Object
-      newInteger = e.FormattedValue
+      Dim valore As Object
+      valore = e.FormattedValue
 
       'Prova a convertire i valori nei vari formati. Se sbagliato, annulla il valore inserito
 
@@ -214,37 +213,37 @@ Public Class Main
 
         Case 1
           'Colonna del valore 
-          If Not Double.TryParse(newInteger.ToString, Nothing) Then
+          If Not Double.TryParse(valore.ToString, Nothing) Then
             e.Cancel = True
           End If
 
         Case 2
           'Colonna del valore 
-          If Not Double.TryParse(newInteger.ToString, Nothing) Then
+          If Not Double.TryParse(valore.ToString, Nothing) Then
             e.Cancel = True 'Set to True to abort event.
           End If
 
         Case 3
           'Colonna del valore 
-          If Not Double.TryParse(newInteger.ToString, Nothing) Then
+          If Not Double.TryParse(valore.ToString, Nothing) Then
             e.Cancel = True 'Set to True to abort event.
           End If
 
         Case 4
           'Colonna del valore 
-          If Not Double.TryParse(newInteger.ToString, Nothing) Then
+          If Not Double.TryParse(valore.ToString, Nothing) Then
             e.Cancel = True 'Set to True to abort event.
           End If
 
         Case 5
           'Colonna del valore 
-          If Not Double.TryParse(newInteger.ToString, Nothing) Then
+          If Not Double.TryParse(valore.ToString, Nothing) Then
             e.Cancel = True 'Set to True to abort event.
           End If
 
         Case 7
           'Colonna del valore 
-          If Not Double.TryParse(newInteger.ToString, Nothing) Then
+          If Not Double.TryParse(valore.ToString, Nothing) Then
             e.Cancel = True 'Set to True to abort event.
           End If
       End Select
@@ -263,29 +262,26 @@ Public Class Main
       Return
     End If
 
-    Dim cell As DataGridViewCell
-    Dim newInteger As Object
+    Dim valore As Object
 
-    Dim nonNovo As DataGridViewRow
-    Dim rowCollection As DataGridViewRowCollection = Tabella.Rows
+    Dim riga As DataGridViewRow
 
-    nonNovo = rowCollection.Item(e.RowIndex)
+    riga = Tabella.Rows(e.RowIndex)
 
-    If Not nonNovo.IsNewRow Then
-      cell = nonNovo.Cells(e.ColumnIndex)
-      newInteger = cell.Value
+    If Not riga.IsNewRow Then
+      valore = riga.Cells(e.ColumnIndex).Value
       ' Column indices follow the order set in OnHandleCreated and BNuovoStrato_Click: 0 material,
       ' 1 h, 2 gamma, 3 fi, 4 cohesion, 5 NSPT, 6 button, 7 Winkler.
       Select Case e.ColumnIndex
         Case 0
           'Colonna del terreno
-          g_str.strati(e.RowIndex).terra.materiale = newInteger.ToString
+          g_str.strati(e.RowIndex).terra.materiale = valore.ToString
           Panel4.Invalidate()
 
         Case 1
           'Colonna del valore 
           Dim h As Double
-          If Double.TryParse(newInteger.ToString, h) Then
+          If Double.TryParse(valore.ToString, h) Then
             g_str.strati(e.RowIndex).h = h
             Panel4.Invalidate()
           End If
@@ -293,7 +289,7 @@ Public Class Main
         Case 2
           'Colonna del valore 
           Dim gamma As Double
-          If Double.TryParse(newInteger.ToString, gamma) Then
+          If Double.TryParse(valore.ToString, gamma) Then
             g_str.strati(e.RowIndex).terra.gamma = gamma
             Panel4.Invalidate()
           End If
@@ -301,7 +297,7 @@ Public Class Main
         Case 3
           'Colonna del valore 
           Dim fi As Double
-          If Double.TryParse(newInteger.ToString, fi) Then
+          If Double.TryParse(valore.ToString, fi) Then
             g_str.strati(e.RowIndex).terra.fi = fi
             Panel4.Invalidate()
           End If
@@ -309,7 +305,7 @@ Public Class Main
         Case 4
           'Colonna del valore 
           Dim coesione As Double
-          If Double.TryParse(newInteger.ToString, coesione) Then
+          If Double.TryParse(valore.ToString, coesione) Then
             g_str.strati(e.RowIndex).terra.coesione = coesione
             Panel4.Invalidate()
           End If
@@ -317,7 +313,7 @@ Public Class Main
         Case 5
           'Colonna del valore 
           Dim NSPT As Double
-          If Double.TryParse(newInteger.ToString, NSPT) Then
+          If Double.TryParse(valore.ToString, NSPT) Then
             g_str.strati(e.RowIndex).terra.NSPT = NSPT
             Panel4.Invalidate()
           End If
@@ -325,7 +321,7 @@ Public Class Main
         Case 7
           'Colonna del valore 
           Dim winkler As Double
-          If Double.TryParse(newInteger.ToString, winkler) Then
+          If Double.TryParse(valore.ToString, winkler) Then
             g_str.strati(e.RowIndex).terra.winkler = winkler
             Panel4.Invalidate()
           End If
