@@ -41,7 +41,7 @@ Partial Class Main
     Me.TabControl1 = New System.Windows.Forms.TabControl()
     Me.Dati = New System.Windows.Forms.TabPage()
     Me.Panel5 = New System.Windows.Forms.Panel()
-    Me.B_Correlaioni = New System.Windows.Forms.Button()
+    Me.B_Correlazioni = New System.Windows.Forms.Button()
     Me.TB_Falda = New System.Windows.Forms.TextBox()
     Me.CheckBoxFalda = New System.Windows.Forms.CheckBox()
     Me.B_Rimuovi = New System.Windows.Forms.Button()
@@ -317,7 +317,7 @@ Partial Class Main
     'Panel5
     '
     Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-    Me.Panel5.Controls.Add(Me.B_Correlaioni)
+    Me.Panel5.Controls.Add(Me.B_Correlazioni)
     Me.Panel5.Controls.Add(Me.TB_Falda)
     Me.Panel5.Controls.Add(Me.CheckBoxFalda)
     Me.Panel5.Controls.Add(Me.B_Rimuovi)
@@ -328,15 +328,15 @@ Partial Class Main
     Me.Panel5.Size = New System.Drawing.Size(482, 362)
     Me.Panel5.TabIndex = 0
     '
-    'B_Correlaioni
+    'B_Correlazioni
     '
-    Me.B_Correlaioni.Location = New System.Drawing.Point(165, 305)
-    Me.B_Correlaioni.Name = "B_Correlaioni"
-    Me.B_Correlaioni.Size = New System.Drawing.Size(145, 32)
-    Me.B_Correlaioni.TabIndex = 5
-    Me.B_Correlaioni.TabStop = False
-    Me.B_Correlaioni.Text = "Ini nel codice"
-    Me.B_Correlaioni.UseVisualStyleBackColor = True
+    Me.B_Correlazioni.Location = New System.Drawing.Point(165, 305)
+    Me.B_Correlazioni.Name = "B_Correlazioni"
+    Me.B_Correlazioni.Size = New System.Drawing.Size(145, 32)
+    Me.B_Correlazioni.TabIndex = 5
+    Me.B_Correlazioni.TabStop = False
+    Me.B_Correlazioni.Text = "Ini nel codice"
+    Me.B_Correlazioni.UseVisualStyleBackColor = True
     '
     'TB_Falda
     '
@@ -1145,7 +1145,7 @@ Partial Class Main
     Friend WithEvents BSuggerisciG As System.Windows.Forms.Button
     Friend WithEvents RB_B As System.Windows.Forms.RadioButton
     Friend WithEvents Label500 As System.Windows.Forms.Label
-    Friend WithEvents B_Correlaioni As System.Windows.Forms.Button
+    Friend WithEvents B_Correlazioni As System.Windows.Forms.Button
     Public WithEvents TB_ll As System.Windows.Forms.TextBox
     Public WithEvents TB_li As System.Windows.Forms.TextBox
     Friend WithEvents DataGridViewComboBoxColumn1 As System.Windows.Forms.DataGridViewComboBoxColumn

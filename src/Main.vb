@@ -58,7 +58,7 @@ Public Class Main
     End If
 
 
-    Me.B_Correlaioni.Text = "Correlazioni NSPT <=> φ"
+    Me.B_Correlazioni.Text = "Correlazioni NSPT <=> φ"
 
   End Sub
 
@@ -127,7 +127,7 @@ Public Class Main
   ''' RigaCheChiama tells that form which layer row to fill. The form is modeless, so opening
   ''' another table overwrites the row.
   ''' </summary>
-  Private Sub DataGridView1_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabella.CellContentClick
+  Private Sub Tabella_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabella.CellContentClick
 
     Dim table As DataGridView = CType(sender, DataGridView)
 
@@ -474,7 +474,7 @@ Public Class Main
   ''' <summary>
   ''' When the water table is switched on, zf is read from the box at once. Unreadable text gives 0.
   ''' </summary>
-  Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxFalda.CheckedChanged
+  Private Sub CheckBoxFalda_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxFalda.CheckedChanged
     If CheckBoxFalda.Checked = True Then
       TB_Falda.Enabled = True
       g_falda.attiva = True
@@ -804,7 +804,7 @@ Public Class Main
 
   End Sub
 
-  Private Sub B_Correlaioni_Click(sender As System.Object, e As System.EventArgs) Handles B_Correlaioni.Click
+  Private Sub B_Correlazioni_Click(sender As System.Object, e As System.EventArgs) Handles B_Correlazioni.Click
     Dim frmCorrelazioni As New Correlazioni
     frmCorrelazioni.Show()
   End Sub

@@ -16,7 +16,7 @@ Public Class AvvioTest
 
     <Fact>
     Public Sub Correlazioni_si_apre_dal_bottone()
-        UI(Sub() g_main.B_Correlaioni.PerformClick())
+        UI(Sub() g_main.B_Correlazioni.PerformClick())
         Assert.NotNull(Aperta(GetType(Correlazioni)))
     End Sub
 
