@@ -1,6 +1,6 @@
 Public Class Tabelle_B
 
-    Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
         Me.Close()
 
     End Sub
@@ -9,7 +9,7 @@ Public Class Tabelle_B
     ''' Stores the typed value in the selected layer, parsed with the current culture's decimal
     ''' separator. A rejected entry keeps the dialog open and leaves that layer as it was.
     ''' </summary>
-    Private Sub B_OK_IRSSkinFriction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_OK_RadiceSkinFriction.Click
+    Private Sub B_OK_RadiceSkinFriction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_OK_RadiceSkinFriction.Click
         Dim svalue As String = TB_RadiceSkinFriction.Text
 
 
@@ -23,7 +23,7 @@ Public Class Tabelle_B
         End If
     End Sub
 
-    Private Sub TB_GravitySkinFriction_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_RadiceSkinFriction.KeyDown
+    Private Sub TB_RadiceSkinFriction_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_RadiceSkinFriction.KeyDown
         Dim svalue As String
         Dim y As Double
 
@@ -41,10 +41,6 @@ Public Class Tabelle_B
             Me.TB_RadiceSkinFriction.Undo()
             Me.Close()
         End If
-    End Sub
-
-    Private Sub BCancel_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
-        Me.Close()
     End Sub
 
     ''' <summary>

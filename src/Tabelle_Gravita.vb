@@ -1,6 +1,6 @@
 Public Class Tabelle_Gravita
 
-    Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
         Me.Close()
 
     End Sub
@@ -9,7 +9,7 @@ Public Class Tabelle_Gravita
     ''' Stores the typed value in the selected layer, parsed with the current culture's decimal
     ''' separator. A rejected entry keeps the dialog open and leaves that layer as it was.
     ''' </summary>
-    Private Sub B_OK_IRSSkinFriction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_OK_GravitySkinFriction.Click
+    Private Sub B_OK_GravitySkinFriction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_OK_GravitySkinFriction.Click
         Dim svalue As String = TB_GravitySkinFriction.Text
 
 
@@ -41,10 +41,6 @@ Public Class Tabelle_Gravita
             Me.TB_GravitySkinFriction.Undo()
             Me.Close()
         End If
-    End Sub
-
-    Private Sub BCancel_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCancel.Click
-        Me.Close()
     End Sub
 
     ''' <summary>
